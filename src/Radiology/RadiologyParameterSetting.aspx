@@ -9,6 +9,18 @@
     <link href="../CSS/EMRPatientRecord.css" rel="stylesheet" type="text/css" />
     <link href="../css/NSStyle.css" rel="stylesheet" type="text/css" />
     <link href="../jqueryui/css/cupertino/jquery-ui-1.10.0.custom.css" rel="stylesheet" />
+    <script src="../Scripts/jquery-1.10.2.min.js" type="text/javascript"></script>
+    <script type="text/javascript">
+        function ShowError(title, message) {
+            alert(title + ': ' + message);
+        }
+        // Mode Of Call is enabled only while Patient Calling is Yes.
+        function setPatientCallingCombobox() {
+            $('#cmbModeOFCall').prop('disabled', $('#cmbPatientCalling').val() != 'Y');
+        }
+        // Bound on the document, so that it still holds after the UpdatePanel replaces the controls.
+        $(document).on('change', '#cmbPatientCalling', setPatientCallingCombobox);
+    </script>
 </head>
 <body>
     <form id="form1" runat="server">
