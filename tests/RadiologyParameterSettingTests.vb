@@ -21,6 +21,12 @@ Public Class RadiologyParameterSettingTests
         ' An interval of 0 is not shown.
         Assert.DoesNotContain("value=", Control(page, "txtAutosaveInterval"))
         Assert.Contains("setPatientCallingCombobox();", page)
+
+        ' A saved counter that is no longer in the list leaves the placeholder selected and the fields after it loaded.
+        Sql("INSERT OR REPLACE INTO RadiologyParameter VALUES ('HO-OPEN', 'O2', 'N', 'Y', 'N', 'Y', 5, 'Y', 'Y', 'N', 'NON', 'GONE', 45)")
+        page = OpenPage(Client("HO-OPEN", "O2"))
+        Assert.Contains("selected=""selected"" value=""0""", Control(page, "DRPbillingCounter"))
+        Assert.Contains("value=""45""", Control(page, "txtAutosaveInterval"))
     End Sub
 
     <Fact>

@@ -59,7 +59,7 @@ Partial Class Radiology_RadiologyParameterSetting
                     cmbModeOFCall.Attributes.Add("disabled", "disabled")
                 End If
 
-                If Len(Trim(.DefaultBillingCounter)) > 0 Then
+                If Len(Trim(.DefaultBillingCounter)) > 0 AndAlso DRPbillingCounter.Items.FindByValue(.DefaultBillingCounter) IsNot Nothing Then
                     DRPbillingCounter.SelectedValue = .DefaultBillingCounter
 
                 Else
