@@ -39,9 +39,8 @@ Partial Class Radiology_RadiologyParameterSetting
 
     Private Sub FormParameter()
         Try
-            Dim RadioBLL As New RadiologyBLL()
-            Dim _ParaMeterDTO As New RadiologyParameterDTO()
-            _ParaMeterDTO = RadioBLL.GetRadiologyParaMeterSettings(CStr(Session("HoCode")), CStr(Session("OutletCode")))
+            Dim _ParaMeterDTO As RadiologyParameterDTO
+            _ParaMeterDTO = _radioBLL.GetRadiologyParaMeterSettings(CStr(Session("HoCode")), CStr(Session("OutletCode")))
             With _ParaMeterDTO
                 cmbOrderAcceptenceReqResultEntry.Value = CStr(.orderAcceptenceRequResultEntry)
                 cmbResultDeliveryOnPrinting.Value = CStr(.ResultDelimarkingOnResultPrint)
@@ -110,9 +109,9 @@ Partial Class Radiology_RadiologyParameterSetting
             With _radiologyParameterDTO
                 .MH_CODE = CStr(Session("HoCode"))
                 .RadioOutlet = CStr(Session("OutletCode"))
-                .orderAcceptenceRequResultEntry = CChar((cmbOrderAcceptenceReqResultEntry.Value))
-                .ResultDelimarkingOnResultPrint = CChar((cmbResultDeliveryOnPrinting.Value))
-                .ResultVeriRequired = CChar((cmbverirequired.Value))
+                .orderAcceptenceRequResultEntry = CChar(cmbOrderAcceptenceReqResultEntry.Value)
+                .ResultDelimarkingOnResultPrint = CChar(cmbResultDeliveryOnPrinting.Value)
+                .ResultVeriRequired = CChar(cmbverirequired.Value)
                 .ShowChargesEntryInAppointment = cmbCharges.Value
                 .QueryBackDays = CInt(Val(txtbackQuery.Value))
                 .ShowProcedure = cmbShowProc.Value
@@ -128,7 +127,6 @@ Partial Class Radiology_RadiologyParameterSetting
                 ' Val of an empty box gives 0.
                 .AutosaveResultInterval = Val(txtAutosaveInterval.Value)
             End With
-            isSuccess = False
             isSuccess = _radioBLL.SaveRadiologyParameter(_radiologyParameterDTO)
             If (isSuccess) Then
                 _genFn.RunScript(Me, "ShowError('Info','Parameter Updated Successfully ');setPatientCallingCombobox();", True)
@@ -144,7 +142,7 @@ Partial Class Radiology_RadiologyParameterSetting
     End Sub
     Public Sub Fillcombo()
 
-        Dim dtcounter As New DataTable
+        Dim dtcounter As DataTable
         Dim BilCntBLL As New BillingBLL
         dtcounter = BilCntBLL.GetCounter(Trim(Session("HoCode")))
         Dim doctoritem As New ListItem
