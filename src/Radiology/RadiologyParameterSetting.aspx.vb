@@ -145,9 +145,9 @@ Partial Class Radiology_RadiologyParameterSetting
         Dim dtcounter As DataTable
         Dim BilCntBLL As New BillingBLL
         dtcounter = BilCntBLL.GetCounter(Trim(Session("HoCode")))
-        Dim doctoritem As New ListItem
-        doctoritem.Text = "--Select--"
-        doctoritem.Value = 0
+        Dim placeholderItem As New ListItem
+        placeholderItem.Text = "--Select--"
+        placeholderItem.Value = 0
         If dtcounter.Rows.Count > 0 Then
             DRPbillingCounter.Items.Clear()
             DRPbillingCounter.DataTextField = "CNC_DESC"
@@ -156,10 +156,10 @@ Partial Class Radiology_RadiologyParameterSetting
             DRPbillingCounter.DataBind()
             ' The placeholder is inserted after DataBind because DataBind replaces the items. Both
             ' branches keep it at index 0.
-            DRPbillingCounter.Items.Insert(0, doctoritem)
+            DRPbillingCounter.Items.Insert(0, placeholderItem)
         Else
             DRPbillingCounter.Items.Clear()
-            DRPbillingCounter.Items.Insert(0, doctoritem)
+            DRPbillingCounter.Items.Insert(0, placeholderItem)
         End If
 
     End Sub
